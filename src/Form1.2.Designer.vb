@@ -1,0 +1,63 @@
+Partial Class Form1
+    Inherits JK_Bibliotekax_4.Form_Pusta
+
+    Public WithEvents PrintDocument3 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Public WithEvents DGV_Normy As System.Windows.Forms.DataGridView
+    Public WithEvents DGV_Badania As System.Windows.Forms.DataGridView
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Public WithEvents Timer_Drukowanie As System.Windows.Forms.Timer
+    Public WithEvents Timer_progres As System.Windows.Forms.Timer
+    Public WithEvents Button_Odswiez As System.Windows.Forms.Button
+    Public WithEvents Button_WczytajN As System.Windows.Forms.Button
+    Public WithEvents Button_WczytajB As System.Windows.Forms.Button
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Public WithEvents DGV_Wynik As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBox_Wynik As System.Windows.Forms.GroupBox
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Public WithEvents Button_Zapisz_W As System.Windows.Forms.Button
+    Public WithEvents Button_Odswiez2 As System.Windows.Forms.Button
+    Public WithEvents DGV_AWyniki As System.Windows.Forms.DataGridView
+    Friend WithEvents DGV_Wynik_ID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Wynik_Typ As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Wynik_Suma As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Wynik_Zn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Wynik_Pb As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Wynik_Sn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Wynik_P As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Wynik_Mn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Wynik_Fe As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Wynik_Ni As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Wynik_Si As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Wynik_Mg As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Wynik_Al As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Wynik_S As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Wynik_Sb As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Wynik_Cu As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Public WithEvents Button_ArchivN As System.Windows.Forms.Button
+    Friend WithEvents TableLayoutPanel5 As System.Windows.Forms.TableLayoutPanel
+    Public WithEvents Button_ArchivB As System.Windows.Forms.Button
+    Friend WithEvents DGV_Normy_id As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Normy_Plik As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Normy_Data As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Normy_Check As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents DGV_Badania_ID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Badania_Plik As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Badania_Data As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_Badania_Check As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents DGV_AWyniki_ID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_AWyniki_PlikZrod As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_AWyniki_Plik As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_AWyniki_Data As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGV_AWyniki_Check As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents TableLayoutPanel6 As System.Windows.Forms.TableLayoutPanel
+    Public WithEvents Button_ArchivAWynik As System.Windows.Forms.Button
+    Public WithEvents Button_FiltrujKasuj_N As System.Windows.Forms.Button
+    Public WithEvents Button_Filtruj_N As System.Windows.Forms.Button
+    Friend WithEvents TextBox_Filtruj_N As System.Windows.Forms.TextBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Public WithEvents Button_FiltrujKasuj_B As System.Windows.Forms.Button
+
+End Class
