@@ -1,0 +1,7 @@
+' Stand-in for the maker's library JK_Bibliotekax_4, which can't be had (see README.md):
+' no licence can be checked here, so the program always runs as the demo version.
+Public Module Module_JK_Licencja
+
+    Public _Czy_Wersja_Demo As Boolean = True
+
+End Module
