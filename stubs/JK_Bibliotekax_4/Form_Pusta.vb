@@ -20,4 +20,22 @@ Public Class Form_Pusta
         MainMenuStrip = MenuStrip_Glowne
     End Sub
 
+    Private Sub TSMI_Konfiguracja_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TSMI_Konfiguracja.Click
+        Using Okno As New JK_Form_Konfiguracja
+            Okno.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub TSMI_Operatorzy_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TSMI_Operatorzy.Click
+        Using Okno As New JK_Form_Operatorzy
+            Okno.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub TSMI_ZmianaHasla_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TSMI_ZmianaHasla.Click
+        Using Okno As New JK_Form_Zmiana_Hasla
+            Okno.ShowDialog(Me)
+        End Using
+    End Sub
+
 End Class
