@@ -9,12 +9,7 @@ Public Class JK_Form_Wprowadz_Liczba
     Public Button_Anuluj As New Button With {.Name = "Button_Anuluj", .Text = "Anuluj", .DialogResult = DialogResult.Cancel}
 
     Public Sub New()
-        Text = "Wprowadź liczbę"
-        FormBorderStyle = FormBorderStyle.FixedDialog
-        StartPosition = FormStartPosition.CenterParent
-        MaximizeBox = False
-        MinimizeBox = False
-        ClientSize = New Size(360, 130)
+        Okno_Dialogowe(Me, "Wprowadź liczbę", New Size(360, 130))
         Controls.AddRange({Label_Grupy, NumericUpDown, Pasek_Przyciskow(Me, Button_OK, Button_Anuluj)})
     End Sub
 

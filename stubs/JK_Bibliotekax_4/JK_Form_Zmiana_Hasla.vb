@@ -8,12 +8,7 @@ Public Class JK_Form_Zmiana_Hasla
     Public Button_Anuluj As New Button With {.Name = "Button_Anuluj", .Text = "Anuluj", .DialogResult = DialogResult.Cancel}
 
     Public Sub New()
-        Text = "Zmiana hasła"
-        FormBorderStyle = FormBorderStyle.FixedDialog
-        StartPosition = FormStartPosition.CenterParent
-        MaximizeBox = False
-        MinimizeBox = False
-        ClientSize = New Size(350, 90)
+        Okno_Dialogowe(Me, "Zmiana hasła", New Size(350, 90))
         Controls.AddRange({New Label With {.Text = "Nowe hasło:", .Location = New Point(12, 17), .AutoSize = True}, TextBox_Haslo,
                            Pasek_Przyciskow(Me, Button_OK, Button_Anuluj)})
     End Sub

@@ -10,9 +10,8 @@ Public Module Module_Komunikat
                                  Optional ByVal Tytul As String = "", Optional ByVal Tekst As String = "",
                                  Optional ByVal Przycisk_1 As String = "", Optional ByVal Przycisk_1_Ikona As _Button_Ikona = _Button_Ikona.Zatwierdz_2,
                                  Optional ByVal Przycisk_2 As String = "") As DialogResult
-        Using Okno As New Form With {.Name = "JK_Komunikat", .Text = Tytul, .FormBorderStyle = FormBorderStyle.FixedDialog,
-                                     .MaximizeBox = False, .MinimizeBox = False, .StartPosition = FormStartPosition.CenterScreen,
-                                     .ClientSize = New Size(440, 170), .BackColor = If(Tlo = _Tlo.Czerwone, Color.MistyRose, Color.AliceBlue)}
+        Using Okno As New Form With {.Name = "JK_Komunikat", .BackColor = If(Tlo = _Tlo.Czerwone, Color.MistyRose, Color.AliceBlue)}
+            Okno_Dialogowe(Okno, Tytul, New Size(440, 170))
             Dim Obraz As Icon = Nothing
             Select Case Ikona
                 Case _Ikona.Blad : Obraz = SystemIcons.Error
@@ -32,6 +31,16 @@ Public Module Module_Komunikat
     ''' <summary>The error's text and the exception's message in a red message window.</summary>
     Public Sub _Bledy_Obsluga_Komunikatow_Catch(ByVal Tekst As String, ByVal ex As Exception, Optional ByVal Tlo As _Tlo = _Tlo.Czerwone, Optional ByVal Ikona As _Ikona = _Ikona.Blad)
         JK_Komunikat(Tlo, Ikona, "Błąd", Tekst & "||" & ex.Message)
+    End Sub
+
+    ''' <summary>A modal window of fixed size in the middle of its owner.</summary>
+    Friend Sub Okno_Dialogowe(ByVal Okno As Form, ByVal Tytul As String, ByVal Rozmiar As Size)
+        Okno.Text = Tytul
+        Okno.FormBorderStyle = FormBorderStyle.FixedDialog
+        Okno.StartPosition = FormStartPosition.CenterParent
+        Okno.MaximizeBox = False
+        Okno.MinimizeBox = False
+        Okno.ClientSize = Rozmiar
     End Sub
 
     ''' <summary>
