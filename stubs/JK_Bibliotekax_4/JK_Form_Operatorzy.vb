@@ -4,7 +4,7 @@
 Public Class JK_Form_Operatorzy
     Inherits Form
 
-    Public DGV_Operatorzy As New DataGridView With {.Name = "DGV_Operatorzy", .Dock = DockStyle.Fill, .RowHeadersVisible = True,
+    Public DGV_Operatorzy As New DataGridView With {.Name = "DGV_Operatorzy", .Dock = DockStyle.Fill,
                                                     .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill}
     Public WithEvents Button_Zapisz As New Button With {.Name = "Button_Zapisz", .Text = "Zapisz", .DialogResult = DialogResult.OK}
     Public Button_Anuluj As New Button With {.Name = "Button_Anuluj", .Text = "Anuluj", .DialogResult = DialogResult.Cancel}

@@ -12,6 +12,7 @@ Public Module Module_Komunikat
                                  Optional ByVal Przycisk_2 As String = "") As DialogResult
         Using Okno As New Form With {.Name = "JK_Komunikat", .BackColor = If(Tlo = _Tlo.Czerwone, Color.MistyRose, Color.AliceBlue)}
             Okno_Dialogowe(Okno, Tytul, New Size(440, 170))
+            Okno.StartPosition = FormStartPosition.CenterScreen
             Dim Obraz As Icon = Nothing
             Select Case Ikona
                 Case _Ikona.Blad : Obraz = SystemIcons.Error
