@@ -3,7 +3,7 @@
 Public Class Form_Pusta
     Inherits Form
 
-    Public WithEvents MenuStrip_Glowne As New MenuStrip With {.Name = "MenuStrip_Glowne"}
+    Public MenuStrip_Glowne As New MenuStrip With {.Name = "MenuStrip_Glowne"}
     Public WithEvents TSMI_Konfiguracja As New ToolStripMenuItem("Konfiguracja") With {.Name = "TSMI_Konfiguracja", .Visible = False}
     Public WithEvents TSMI_Operatorzy As New ToolStripMenuItem("Operatorzy") With {.Name = "TSMI_Operatorzy", .Visible = False}
     Public WithEvents TSMI_ZmianaHasla As New ToolStripMenuItem("Zmiana hasła") With {.Name = "TSMI_ZmianaHasla", .Visible = False}

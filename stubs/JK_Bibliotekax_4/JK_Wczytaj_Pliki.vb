@@ -31,7 +31,7 @@ Public Module JK_Wczytaj_Pliki
         Dim Linie() As String = IO.File.ReadAllLines(Plik, Text.Encoding.UTF8)
         For n As Integer = Pierwsza_Linia - 1 To Linie.Length - 1
             If Linie(n).Trim = "" Then Continue For
-            Dim Pola() As String = Linie(n).Split({Separator}, StringSplitOptions.None)
+            Dim Pola() As String = JK_Split(Linie(n), Separator, StringSplitOptions.None)
             If Kwalifikator <> "" Then
                 For i As Integer = 0 To Pola.Length - 1
                     If Pola(i).StartsWith(Kwalifikator) AndAlso Pola(i).EndsWith(Kwalifikator) AndAlso Pola(i).Length >= 2 * Kwalifikator.Length Then
