@@ -344,9 +344,9 @@ Partial Public Class Form1
                             'Konwersja wyniku badania
                             Dim _WynikText1 As String = DGV_Wynik.Rows(1).Cells(_Kol.Index).Value & ""
 
-                            ' An empty measured value counts as 0, so it passes only when the
-                            ' lower bound is 0.
-                            If _WynikText1.Trim = "" Then
+                            ' An empty measured value, or the import's "-" for a missing one,
+                            ' counts as 0, so it passes only when the lower bound is 0.
+                            If _WynikText1.Trim = "" Or _WynikText1.Trim = "-" Then
                                 _WynikText1 = 0
                             Else
                                 _WynikText1 = _WynikText1.Replace(".", ",")

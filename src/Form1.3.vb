@@ -104,10 +104,10 @@ Partial Public Class Form1
                 While j < _DataTable_B.Columns.Count - 1
                     If _DataTable_B.Columns(j).ColumnName.Split("#").Length > 1 Then
                         Dim ColumnName As String = _DataTable_B.Columns(j).ColumnName
-                        Dim value As String = _DataTable_B.Rows(0)(ColumnName).ToString
+                        Dim value As String = JK_Null(_DataTable_B.Rows(0)(ColumnName), "-").ToString
                         ' Dots become commas so CDbl parses the number under a comma-decimal
                         ' culture. The stored text goes back to dots.
-                        value = JK_Null(value, "-").ToString.Replace(".", ",").Trim
+                        value = value.Replace(".", ",").Trim
 
                         If _test.Columns.IndexOf(("JK_Normy_" & ColumnName.Split("#")(0)).ToString) > -1 Then
                             _Kolumny_SQL = _Kolumny_SQL & ", JK_Normy_" & ColumnName.Split("#")(0)
@@ -155,14 +155,15 @@ Partial Public Class Form1
                 _wpisz_wartosc.NumericUpDown.Maximum = 999999
                 If DGV_Wynik.Columns(e.ColumnIndex).Name = "DGV_Wynik_Cu" Then
                     ' Offers Cu as the balance to 100%. Suma already includes the current Cu, so
-                    ' Suma 99.20 with Cu 60.00 proposes 100 - 99.20 + 60.00 = 60.80.
-                    _wpisz_wartosc.NumericUpDown.Value = 100 - CDbl(DGV_Wynik.Rows(e.RowIndex).Cells.Item("DGV_Wynik_Suma").Value.ToString.Replace(".", ",")) + CDbl(DGV_Wynik.Rows(e.RowIndex).Cells.Item("DGV_Wynik_Cu").Value.ToString.Replace(".", ","))
+                    ' Suma 99.20 with Cu 60.00 proposes 100 - 99.20 + 60.00 = 60.80. An empty Cu, or
+                    ' the import's "-", counts as 0.
+                    _wpisz_wartosc.NumericUpDown.Value = 100 - CDbl(DGV_Wynik.Rows(e.RowIndex).Cells.Item("DGV_Wynik_Suma").Value.ToString.Replace(".", ",")) + CDbl(IIf(JK_Null(DGV_Wynik.Rows(e.RowIndex).Cells.Item("DGV_Wynik_Cu").Value, "0").ToString.Trim = "" Or JK_Null(DGV_Wynik.Rows(e.RowIndex).Cells.Item("DGV_Wynik_Cu").Value, "0").ToString.Trim = "-", 0, JK_Null(DGV_Wynik.Rows(e.RowIndex).Cells.Item("DGV_Wynik_Cu").Value, "0")).ToString.Replace(".", ","))
                     ' Selects the whole number so typing replaces it.
                     _wpisz_wartosc.NumericUpDown.Select(0, Format(_wpisz_wartosc.NumericUpDown.Value, "########0.00").Length + 1)
                 Else
 
-                    ' An empty cell starts the editor at 0.
-                    _wpisz_wartosc.NumericUpDown.Value = CDbl(IIf(JK_Null(DGV_Wynik.Rows(e.RowIndex).Cells.Item(e.ColumnIndex).Value, "0").ToString.Trim = "", 0, DGV_Wynik.Rows(e.RowIndex).Cells.Item(e.ColumnIndex).Value).ToString.Replace(".", ","))
+                    ' An empty cell, or the import's "-", starts the editor at 0.
+                    _wpisz_wartosc.NumericUpDown.Value = CDbl(IIf(JK_Null(DGV_Wynik.Rows(e.RowIndex).Cells.Item(e.ColumnIndex).Value, "0").ToString.Trim = "" Or JK_Null(DGV_Wynik.Rows(e.RowIndex).Cells.Item(e.ColumnIndex).Value, "0").ToString.Trim = "-", 0, JK_Null(DGV_Wynik.Rows(e.RowIndex).Cells.Item(e.ColumnIndex).Value, "0")).ToString.Replace(".", ","))
                     _wpisz_wartosc.NumericUpDown.Select(0, Format(_wpisz_wartosc.NumericUpDown.Value, "########0.00").Length + 1)
                 End If
                 If _wpisz_wartosc.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
@@ -190,8 +191,8 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' For "Badanie" and "Wynik Badania" rows, Suma is the sum of every grid column except ID, Typ,
-    ''' both file names, Data and Suma itself. Empty cells are skipped. The result is written with
-    ''' two decimals and a dot, e.g. 60.80 + 39.20 gives "100.00".
+    ''' both file names, Data and Suma itself. Empty cells and the import's "-" are skipped. The result
+    ''' is written with two decimals and a dot, e.g. 60.80 + 39.20 gives "100.00".
     ''' </summary>
     Private Sub Policz_Procenty()
 
@@ -208,7 +209,7 @@ Partial Public Class Form1
                        DGVColumn.DataPropertyName <> "JK_Normy_NazwaPlikuZrod" And _
                        DGVColumn.DataPropertyName <> "JK_Normy_Data" And _
                        DGVColumn.DataPropertyName <> "JK_Normy_Suma" Then
-                        If row.Item(DGVColumn.DataPropertyName).ToString.Trim <> "" Then
+                        If row.Item(DGVColumn.DataPropertyName).ToString.Trim <> "" And row.Item(DGVColumn.DataPropertyName).ToString.Trim <> "-" Then
                             Suma_procentow = Suma_procentow + CDbl(row.Item(DGVColumn.DataPropertyName).ToString.Replace(".", ","))
                         End If
 

@@ -82,10 +82,10 @@ Partial Public Class Form1
                             ' The dot-to-comma swap before CDbl and the comma-to-dot swap after
                             ' Format expect a comma decimal separator. For example, "12.345"
                             ' becomes 12.345, rounds away from zero to 12.35 and is written as
-                            ' "12.35". A blank cell writes 0.00.
+                            ' "12.35". A blank cell, or the import's "-", writes 0.00.
                             Linia2 = Linia2 & ",""" & " """"," &
-                                     Format(Math.Round(CDbl(IIf(JK_Null(wiersz.Cells.Item(kj.Index).Value, "0").ToString.Trim = "", 0,
-                                                                JK_Null(wiersz.Cells.Item(kj.Index).Value.replace(".", ","), 0))),
+                                     Format(Math.Round(CDbl(IIf(JK_Null(wiersz.Cells.Item(kj.Index).Value, "0").ToString.Trim = "" Or JK_Null(wiersz.Cells.Item(kj.Index).Value, "0").ToString.Trim = "-", 0,
+                                                                JK_Null(wiersz.Cells.Item(kj.Index).Value, 0).ToString.Replace(".", ","))),
                                                        2, MidpointRounding.AwayFromZero), "###0.00").Replace(",", ".")
 
                             ' The .jk_csv line is date;program, then ^name;value for each element,
@@ -93,8 +93,8 @@ Partial Public Class Form1
                             Linia4 = Linia4 & "^" & kj.DataPropertyName.Replace("JK_Normy_", "")
 
                             Linia4 = Linia4 & ";" &
-                                     Format(Math.Round(CDbl(IIf(JK_Null(wiersz.Cells.Item(kj.Index).Value, "0").ToString.Trim = "", 0,
-                                                                JK_Null(wiersz.Cells.Item(kj.Index).Value.replace(".", ","), 0))),
+                                     Format(Math.Round(CDbl(IIf(JK_Null(wiersz.Cells.Item(kj.Index).Value, "0").ToString.Trim = "" Or JK_Null(wiersz.Cells.Item(kj.Index).Value, "0").ToString.Trim = "-", 0,
+                                                                JK_Null(wiersz.Cells.Item(kj.Index).Value, 0).ToString.Replace(".", ","))),
                                                        2, MidpointRounding.AwayFromZero), "###0.00").Replace(",", ".")
 
                         End If
@@ -125,7 +125,7 @@ Partial Public Class Form1
             strumien_Zapisz.Close()    'zamyka
 
             ' The second file has the same path with a .jk_csv extension.
-            Dim Nazwa_Zapis As String = Zapisz_Plik.FileName.Replace(".csv", ".jk_csv")
+            Dim Nazwa_Zapis As String = IO.Path.ChangeExtension(Zapisz_Plik.FileName, ".jk_csv")
 
             Dim strumien_Zapisz_JK As New IO.StreamWriter(Nazwa_Zapis)
             strumien_Zapisz_JK.WriteLine(Linia4)

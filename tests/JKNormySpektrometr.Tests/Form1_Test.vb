@@ -79,10 +79,10 @@ Public Class Form1_Test
     End Sub
 
     <Fact>
-    Public Sub Import_badania_dodaje_wiersz_za_kazdym_razem()
+    Public Sub Import_badania_dodaje_wiersz_za_kazdym_razem_a_pusta_wartosc_zapisuje_jako_kreske()
         Using F As Form1 = Nowy_Form1()
             Zaloguj(F)
-            Dim Plik As String = Plik_Badania("Wytop 12.csv", "Cu", "58,412", "Pb", "3.1", "Zn", "38,35")
+            Dim Plik As String = Plik_Badania("Wytop 12.csv", "Cu", "58,412", "Pb", "3.1", "Fe", "", "Zn", "38,35")
             Wybierz_Plik(Plik)
             F.Button_WczytajB.PerformClick()
             Wybierz_Plik(Plik)
@@ -90,17 +90,17 @@ Public Class Form1_Test
 
             Assert.Equal(2, Normy.Rows.Count)
             For Each Wiersz As DataRow In Normy.Rows
-                Assert.Equal({"Badanie", "Wytop 12.csv", "58.41", "3.1", "38.35", ""},
-                             {Wiersz("JK_Normy_Typ"), Wiersz("JK_Normy_NazwaPliku"), Wiersz("JK_Normy_Cu"), Wiersz("JK_Normy_Pb"), Wiersz("JK_Normy_Zn"), Wiersz("JK_Normy_Sn")})
+                Assert.Equal({"Badanie", "Wytop 12.csv", "58.41", "3.1", "-", "38.35", ""},
+                             {Wiersz("JK_Normy_Typ"), Wiersz("JK_Normy_NazwaPliku"), Wiersz("JK_Normy_Cu"), Wiersz("JK_Normy_Pb"), Wiersz("JK_Normy_Fe"), Wiersz("JK_Normy_Zn"), Wiersz("JK_Normy_Sn")})
             Next
             Assert.Equal({"Wytop 12.csv", "Wytop 12.csv"}, Komorki(F.DGV_Badania, "DGV_Badania_Plik"))
         End Using
     End Sub
 
-    ''' <summary>A standard and a test as the imports write them, both selected for the comparison.</summary>
+    ''' <summary>A standard and a test as the imports write them, the test's empty Fe as "-", both selected for the comparison.</summary>
     Private Shared Sub Norma_i_badanie(ByVal F As Form1)
         Wstaw("Norma", "CW614N.csv", "2026-12-01 08:00:00", "Pb", "2.5 do 3.5", "Sn", "- do 0.3", "Cu", "57 do 59", "Zn", "35 do 40")
-        Wstaw("Badanie", "Wytop 12.csv", "2026-12-02 09:00:00", "Pb", "3.5", "Sn", "0.31", "Cu", "58.2", "Zn", "37.99")
+        Wstaw("Badanie", "Wytop 12.csv", "2026-12-02 09:00:00", "Pb", "3.5", "Sn", "0.31", "Fe", "-", "Cu", "58.2", "Zn", "37.99")
         F.Button_Odswiez.PerformClick()
         F.DGV_Normy.Rows(0).Selected = True
         F.DGV_Badania.Rows(0).Selected = True
@@ -113,8 +113,8 @@ Public Class Form1_Test
             Norma_i_badanie(F)
 
             Assert.Equal({"Norma", "Badanie"}, Komorki(F.DGV_Wynik, "DGV_Wynik_Typ"))
-            Assert.Equal({Color.Black, Color.Red, Color.Black, Color.Black},
-                         {"Pb", "Sn", "Cu", "Zn"}.Select(Function(p) F.DGV_Wynik.Columns("DGV_Wynik_" & p).DefaultCellStyle.ForeColor))
+            Assert.Equal({Color.Black, Color.Red, Color.Black, Color.Black, Color.Black},
+                         {"Pb", "Sn", "Fe", "Cu", "Zn"}.Select(Function(p) F.DGV_Wynik.Columns("DGV_Wynik_" & p).DefaultCellStyle.ForeColor))
             Assert.Equal("100.00", F.DGV_Wynik.Rows(1).Cells("DGV_Wynik_Suma").Value)
         End Using
     End Sub
@@ -126,11 +126,13 @@ Public Class Form1_Test
             Norma_i_badanie(F)
 
             Dim Proponowane As New List(Of Decimal)
+            Wprowadz_Liczbe(0D, Proponowane)
+            Kliknij(F.DGV_Wynik, "DGV_Wynik_Fe", 1, True)
             Wprowadz_Liczbe(0.3D, Proponowane)
             Kliknij(F.DGV_Wynik, "DGV_Wynik_Sn", 1, True)
             Wprowadz_Liczbe(58.5D, Proponowane)
             Kliknij(F.DGV_Wynik, "DGV_Wynik_Cu", 1, True)
-            Assert.Equal({0.31D, 58.21D}, Proponowane)
+            Assert.Equal({0D, 0.31D, 58.21D}, Proponowane)
             Assert.Equal({"0.30", "58.50"}, {F.DGV_Wynik.Rows(1).Cells("DGV_Wynik_Sn").Value, F.DGV_Wynik.Rows(1).Cells("DGV_Wynik_Cu").Value})
             Assert.Equal(Color.Black, F.DGV_Wynik.Columns("DGV_Wynik_Sn").DefaultCellStyle.ForeColor)
             Assert.Equal("100.29", F.DGV_Wynik.Rows(1).Cells("DGV_Wynik_Suma").Value)
