@@ -2,8 +2,6 @@ Imports JK_Bibliotekax_4
 
 
 Partial Public Class Form1
-    Inherits Form_Pusta
-
 
 #Region "   -  *** WCZYTAJ PLIK csv  ***   "
 

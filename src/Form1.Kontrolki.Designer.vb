@@ -1,6 +1,4 @@
 Partial Class Form1
-    Inherits JK_Bibliotekax_4.Form_Pusta
-
     Public WithEvents PrintDocument3 As System.Drawing.Printing.PrintDocument
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Public WithEvents DGV_Normy As System.Windows.Forms.DataGridView

@@ -7,8 +7,6 @@ Imports JK_Bibliotekax_4.Module_Komunikat
 Imports JK_Bibliotekax_4.Module_JK_Tabele
 
 Partial Public Class Form1
-    Inherits JK_Bibliotekax_4.Form_Pusta
-
     Public WithEvents Button_Filtruj_B As System.Windows.Forms.Button
     Public WithEvents Button_FiltrujKasuj_W As System.Windows.Forms.Button
     Public WithEvents Button_Filtruj_W As System.Windows.Forms.Button

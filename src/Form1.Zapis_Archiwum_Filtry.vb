@@ -2,8 +2,6 @@ Imports System.Data.SqlClient
 Imports JK_Bibliotekax_4
 
 Partial Public Class Form1
-    Inherits JK_Bibliotekax_4.Form_Pusta
-
 
     Private Sub Zapisz()
 

@@ -2,8 +2,6 @@ Imports JK_Bibliotekax_4
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Form1
-    Inherits JK_Bibliotekax_4.Form_Pusta
-
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
