@@ -313,7 +313,7 @@ Partial Public Class Form1
                             Dim _WynikText As String = DGV_Wynik.Rows(0).Cells(_Kol.Index).Value & ""
                             ' If the standard text has no "do", both bounds stay 0, so only a
                             ' result of 0 or an empty result passes the check.
-                            Dim _DO As Double = 0 : Dim _OD As Double = 0
+                            Dim _OD As Double = 0 : Dim _DO As Double = 0
                             If _WynikText.Trim <> "" Then
                                 If InStr(_WynikText, "do") > 0 Then
                                     Dim _Split As Array
@@ -324,14 +324,14 @@ Partial Public Class Form1
                                         ' text after it is the upper bound. The upper part still
                                         ' starts with "o", so that letter is stripped. A "-" side
                                         ' reads as 0. Dots become commas because CDbl parses with
-                                        ' the current culture. For example, "0.10do0.30" gives _DO
-                                        ' 0.1 and _OD 0.3 under a comma-decimal culture.
-                                        _DO = CDbl(_WynikText.Split("d")(0).ToString.Replace("-", "0").Replace(".", ","))
+                                        ' the current culture. For example, "0.10do0.30" gives _OD
+                                        ' 0.1 and _DO 0.3 under a comma-decimal culture.
+                                        _OD = CDbl(_WynikText.Split("d")(0).ToString.Replace("-", "0").Replace(".", ","))
                                     End If
 
                                     _Split = JK_Split(_WynikText, "do", StringSplitOptions.None)
                                     If _Split(1).Trim <> "" Then
-                                        _OD = CDbl(_WynikText.Split("d")(1).ToString.Replace("-", "0").Replace("o", "").Replace(".", ","))
+                                        _DO = CDbl(_WynikText.Split("d")(1).ToString.Replace("-", "0").Replace("o", "").Replace(".", ","))
                                     End If
                                 End If
                             Else
@@ -351,7 +351,7 @@ Partial Public Class Form1
                             End If
 
                             'Porownanie wynikow
-                            If Not (CDbl(_WynikText1) >= _DO And CDbl(_WynikText1) <= _OD) Then
+                            If Not (CDbl(_WynikText1) >= _OD And CDbl(_WynikText1) <= _DO) Then
                                 ' Both ends of the range are inclusive: a result of 0.30 against
                                 ' "0.10do0.30" stays black. A result that CDbl cannot parse throws
                                 ' and jumps to the Catch block.
