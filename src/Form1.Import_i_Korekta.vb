@@ -107,7 +107,7 @@ Partial Public Class Form1
                         ' culture. The stored text goes back to dots.
                         value = value.Replace(".", ",").Trim
 
-                        If _test.Columns.IndexOf(("JK_Normy_" & ColumnName.Split("#")(0)).ToString) > -1 Then
+                        If _test.Columns.IndexOf("JK_Normy_" & ColumnName.Split("#")(0)) > -1 Then
                             _Kolumny_SQL = _Kolumny_SQL & ", JK_Normy_" & ColumnName.Split("#")(0)
                             If value <> "-" Then
                                 Dim d As Double = CDbl(value)
@@ -173,7 +173,7 @@ Partial Public Class Form1
                     Dim _temp_DataTable_FX As DataTable = dt.Select().CopyToDataTable()
                     For Each row As Data.DataRow In _temp_DataTable_FX.Rows
                         If row.Item("JK_Normy_Typ") = "Badanie" Then
-                            row.Item(DGV_Wynik.Columns(e.ColumnIndex).DataPropertyName) = Format(_wpisz_wartosc.NumericUpDown.Value, "########0.00").ToString.Replace(",", ".")
+                            row.Item(DGV_Wynik.Columns(e.ColumnIndex).DataPropertyName) = Format(_wpisz_wartosc.NumericUpDown.Value, "########0.00").Replace(",", ".")
                         End If
                     Next
                     _temp_DataTable_FX.AcceptChanges()

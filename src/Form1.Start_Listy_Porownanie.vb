@@ -326,12 +326,11 @@ Partial Public Class Form1
                                         ' reads as 0. Dots become commas because CDbl parses with
                                         ' the current culture. For example, "0.10do0.30" gives _OD
                                         ' 0.1 and _DO 0.3 under a comma-decimal culture.
-                                        _OD = CDbl(_WynikText.Split("d")(0).ToString.Replace("-", "0").Replace(".", ","))
+                                        _OD = CDbl(_WynikText.Split("d")(0).Replace("-", "0").Replace(".", ","))
                                     End If
 
-                                    _Split = JK_Split(_WynikText, "do", StringSplitOptions.None)
                                     If _Split(1).Trim <> "" Then
-                                        _DO = CDbl(_WynikText.Split("d")(1).ToString.Replace("-", "0").Replace("o", "").Replace(".", ","))
+                                        _DO = CDbl(_WynikText.Split("d")(1).Replace("-", "0").Replace("o", "").Replace(".", ","))
                                     End If
                                 End If
                             Else
