@@ -63,36 +63,36 @@ Partial Public Class Form1
 
             For Each wiersz As DataGridViewRow In DGV_Wynik.Rows
                 If wiersz.Cells.Item("DGV_Wynik_Typ").Value = "Badanie" Then
-                    For Each kj As DataGridViewColumn In DGV_Wynik.Columns
+                    For Each kolumna As DataGridViewColumn In DGV_Wynik.Columns
                         ' ID and Suma are left out, and Typ, file names and Data are already in
                         ' the fixed prefix. Every other column is one element.
-                        If kj.DataPropertyName <> "JK_Normy_ID" And kj.DataPropertyName <> "JK_Normy_Typ" And
-                           kj.DataPropertyName <> "JK_Normy_NazwaPliku" And kj.DataPropertyName <> "JK_Normy_NazwaPlikuZrod" And
-                           kj.DataPropertyName <> "JK_Normy_Data" And kj.DataPropertyName <> "JK_Normy_Suma" Then
-                            Linia_Dane_Badanie = Linia_Dane_Badanie & ", '" & Replace(CStr(JK_Null(wiersz.Cells.Item(kj.Index).Value, "")), "'", "''") & "'"
-                            Linia_Tytul = Linia_Tytul & ", " & kj.DataPropertyName
+                        If kolumna.DataPropertyName <> "JK_Normy_ID" And kolumna.DataPropertyName <> "JK_Normy_Typ" And
+                           kolumna.DataPropertyName <> "JK_Normy_NazwaPliku" And kolumna.DataPropertyName <> "JK_Normy_NazwaPlikuZrod" And
+                           kolumna.DataPropertyName <> "JK_Normy_Data" And kolumna.DataPropertyName <> "JK_Normy_Suma" Then
+                            Linia_Dane_Badanie = Linia_Dane_Badanie & ", '" & Replace(CStr(JK_Null(wiersz.Cells.Item(kolumna.Index).Value, "")), "'", "''") & "'"
+                            Linia_Tytul = Linia_Tytul & ", " & kolumna.DataPropertyName
 
                             ' Each element adds its name, without the JK_Normy_ prefix, to two
                             ' header cells.
-                            Linia1 = Linia1 & ",""" & kj.DataPropertyName.Replace("JK_Normy_", "") &
-                                     """,""" & kj.DataPropertyName.Replace("JK_Normy_", "") & """"
+                            Linia1 = Linia1 & ",""" & kolumna.DataPropertyName.Replace("JK_Normy_", "") &
+                                     """,""" & kolumna.DataPropertyName.Replace("JK_Normy_", "") & """"
 
                             ' The dot-to-comma swap before CDbl and the comma-to-dot swap after
                             ' Format expect a comma decimal separator. For example, "12.345"
                             ' becomes 12.345, rounds away from zero to 12.35 and is written as
                             ' "12.35". A blank cell, or the import's "-", writes 0.00.
                             Linia2 = Linia2 & ",""" & " """"," &
-                                     Format(Math.Round(CDbl(IIf(JK_Null(wiersz.Cells.Item(kj.Index).Value, "0").ToString.Trim = "" Or JK_Null(wiersz.Cells.Item(kj.Index).Value, "0").ToString.Trim = "-", 0,
-                                                                JK_Null(wiersz.Cells.Item(kj.Index).Value, 0).ToString.Replace(".", ","))),
+                                     Format(Math.Round(CDbl(IIf(JK_Null(wiersz.Cells.Item(kolumna.Index).Value, "0").ToString.Trim = "" Or JK_Null(wiersz.Cells.Item(kolumna.Index).Value, "0").ToString.Trim = "-", 0,
+                                                                JK_Null(wiersz.Cells.Item(kolumna.Index).Value, 0).ToString.Replace(".", ","))),
                                                        2, MidpointRounding.AwayFromZero), "###0.00").Replace(",", ".")
 
                             ' The .jk_csv line is date;program, then ^name;value for each element,
                             ' for example ...^Fe;12.35^C;0.20.
-                            Linia4 = Linia4 & "^" & kj.DataPropertyName.Replace("JK_Normy_", "")
+                            Linia4 = Linia4 & "^" & kolumna.DataPropertyName.Replace("JK_Normy_", "")
 
                             Linia4 = Linia4 & ";" &
-                                     Format(Math.Round(CDbl(IIf(JK_Null(wiersz.Cells.Item(kj.Index).Value, "0").ToString.Trim = "" Or JK_Null(wiersz.Cells.Item(kj.Index).Value, "0").ToString.Trim = "-", 0,
-                                                                JK_Null(wiersz.Cells.Item(kj.Index).Value, 0).ToString.Replace(".", ","))),
+                                     Format(Math.Round(CDbl(IIf(JK_Null(wiersz.Cells.Item(kolumna.Index).Value, "0").ToString.Trim = "" Or JK_Null(wiersz.Cells.Item(kolumna.Index).Value, "0").ToString.Trim = "-", 0,
+                                                                JK_Null(wiersz.Cells.Item(kolumna.Index).Value, 0).ToString.Replace(".", ","))),
                                                        2, MidpointRounding.AwayFromZero), "###0.00").Replace(",", ".")
 
                         End If
@@ -100,11 +100,11 @@ Partial Public Class Form1
                 Else
                     ' Rows not marked Badanie give values only; the header comes from the Badanie
                     ' row.
-                    For Each kj As DataGridViewColumn In DGV_Wynik.Columns
-                        If kj.DataPropertyName <> "JK_Normy_ID" And kj.DataPropertyName <> "JK_Normy_Typ" And
-                           kj.DataPropertyName <> "JK_Normy_NazwaPliku" And kj.DataPropertyName <> "JK_Normy_NazwaPlikuZrod" And
-                           kj.DataPropertyName <> "JK_Normy_Data" And kj.DataPropertyName <> "JK_Normy_Suma" Then
-                            Linia_Dane_Norma = Linia_Dane_Norma & ", '" & Replace(CStr(JK_Null(wiersz.Cells.Item(kj.Index).Value, "")), "'", "''") & "'"
+                    For Each kolumna As DataGridViewColumn In DGV_Wynik.Columns
+                        If kolumna.DataPropertyName <> "JK_Normy_ID" And kolumna.DataPropertyName <> "JK_Normy_Typ" And
+                           kolumna.DataPropertyName <> "JK_Normy_NazwaPliku" And kolumna.DataPropertyName <> "JK_Normy_NazwaPlikuZrod" And
+                           kolumna.DataPropertyName <> "JK_Normy_Data" And kolumna.DataPropertyName <> "JK_Normy_Suma" Then
+                            Linia_Dane_Norma = Linia_Dane_Norma & ", '" & Replace(CStr(JK_Null(wiersz.Cells.Item(kolumna.Index).Value, "")), "'", "''") & "'"
                         End If
                     Next
                 End If
